@@ -77,7 +77,7 @@ Public Class Launcher
             kill_links()
         Else
             ' Fire up JK!
-            System.Diagnostics.Process.Start(JK_path & "JK.EXE", "-windowgui -path TODOATC_SP -debug log")
+            System.Diagnostics.Process.Start(JK_path & "\JK.EXE", "-windowgui -path TODOATC_SP -debug log")
             ' The launcher closes as soon as the game process has been started.
             Me.Close()
         End If
@@ -109,7 +109,7 @@ Public Class Launcher
             kill_links()
         Else
             ' Fire up JK!
-            System.Diagnostics.Process.Start(JK_path & "JK.EXE", "-windowgui -path TODOATC_MP -debug log")
+            System.Diagnostics.Process.Start(JK_path & "\JK.EXE", "-windowgui -path TODOATC_MP -debug log")
             Me.Close()
         End If
     End Sub

@@ -20,7 +20,8 @@ Public Class LauncherTests
         form.Dispose()
     End Sub
 
-    ' Lays out an install with the stand-in JK.EXE and the given folders, and registers it under key.
+    ' Lays out an install with the stand-in JK.EXE and the given folders, and registers it under key
+    ' with no trailing separator, as Launcher's path joins take it.
     Private Shared Function Install(key As String, ParamArray folders As String()) As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) & "/"
         Directory.CreateDirectory(dir)
@@ -28,7 +29,7 @@ Public Class LauncherTests
             Directory.CreateDirectory(dir & folder)
         Next
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "JK.EXE"), dir & "JK.EXE")
-        Registry.SetValue(key, "Install Path", dir)
+        Registry.SetValue(key, "Install Path", dir.TrimEnd("/"c))
         Return dir
     End Function
 
